@@ -14,7 +14,9 @@ Public Class Explorateur
 
         Try
 
-            Dim tpCurrent As String = nodCurrent.FullPath
+            ' FullPath joins the nodes with "\", so a child of the root "/" reads "/\name", which
+            ' Mono refuses; Windows paths hold no "/\".
+            Dim tpCurrent As String = nodCurrent.FullPath.Replace("/\", "/")
             Dim tpDirectory As String
 
             'dossiers
@@ -48,7 +50,7 @@ Public Class Explorateur
     Handles MytrView1.AfterSelect
         Dim nodSelected As System.Windows.Forms.TreeNode
         nodSelected = e.Node
-        MyPathLabel.Text = nodSelected.FullPath
+        MyPathLabel.Text = nodSelected.FullPath.Replace("/\", "/")
     End Sub
 
     Private Sub Explorateur_Load(sender As Object, e As EventArgs) Handles MyBase.Load
