@@ -504,8 +504,8 @@ Public Class AjouterOutils
 
         ' The filtered list is emptied in place, not replaced, so ListBox1 may still be bound to
         ' it. The list box only shows the new contents after the rebind done in each Case.
-        tableOutilsSelection.Clear()
         ListBox1.SelectedIndex = 0
+        tableOutilsSelection.Clear()
 
         index_choix = ComboBoxChoixCde.SelectedIndex
         ' The Case numbers follow the order of the items set on ComboBoxChoixCde in the designer.
