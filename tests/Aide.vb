@@ -125,12 +125,20 @@ Module Aide
     End Sub
 
     ''' <summary>
-    ''' From "Creer le Ruban": a named tab holding the tools given, back to "Creer le Ruban".
+    ''' From "Creer le Ruban": a new tab named nom, and its tool window opened.
     ''' </summary>
-    Sub AjouterUnOnglet(nom As String, ParamArray outils As Integer())
+    Function OuvrirOutils(nom As String) As AdaptBrisato.AjouterOutils
         Cliquer(Formes.CreerRuban.ButtonOnglet)
         Saisir(Formes.AjouterOnglet.NomOnglet, nom)
         Cliquer(Formes.AjouterOnglet.ButtonAjouterOutils)
+        Return Formes.AjouterOutils
+    End Function
+
+    ''' <summary>
+    ''' From "Creer le Ruban": a named tab holding the tools given, back to "Creer le Ruban".
+    ''' </summary>
+    Sub AjouterUnOnglet(nom As String, ParamArray outils As Integer())
+        OuvrirOutils(nom)
         ChoisirOutils(outils)
         Cliquer(Formes.AjouterOutils.Fermer)
         Cliquer(Formes.AjouterOnglet.ButtonFermerOnglet)

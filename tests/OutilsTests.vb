@@ -8,17 +8,14 @@ Public Class OutilsTests
     ''' </summary>
     Private Function OuvrirOutils() As AjouterOutils
         Traiter(CreerModele())
-        Cliquer(Formes.CreerRuban.ButtonOnglet)
-        Saisir(Formes.AjouterOnglet.NomOnglet, "Outils")
-        Cliquer(Formes.AjouterOnglet.ButtonAjouterOutils)
-        Return Formes.AjouterOutils
+        Return Aide.OuvrirOutils("Outils")
     End Function
 
     ''' <summary>
-    ''' The markup that Fermer handed to the tab, as the children of one group.
+    ''' The markup that Fermer handed to the tab, as one group.
     ''' </summary>
-    Private Function Construits() As XElement()
-        Return XElement.Parse("<group>" & Formes.AjouterOnglet.texteOutil.ToString() & "</group>").Elements().ToArray()
+    Private Function Construits() As XElement
+        Return XElement.Parse("<group>" & Formes.AjouterOnglet.texteOutil.ToString() & "</group>")
     End Function
 
     <Fact>
@@ -41,7 +38,7 @@ Public Class OutilsTests
                 Assert.Equal({"Rupture de temps", "Outils Frise", "Frise"}, fenetre.ListBox2.Items.Cast(Of String))
                 Assert.Equal({122, 127, 119}, fenetre.ListBox3.Items.Cast(Of Integer))
                 Cliquer(fenetre.Fermer)
-                Assert.Equal({"Rupture de temps", "Outils frise", "Frise"}, Construits().Select(Function(e) CStr(e.Attribute("label"))))
+                Assert.Equal({"Rupture de temps", "Outils frise", "Frise"}, Etiquettes(Construits()))
             End Sub)
     End Sub
 
@@ -71,7 +68,7 @@ Public Class OutilsTests
                 Dim premier As Integer = VarGlobal.nbBouton
                 Cliquer(fenetre.Fermer)
                 Assert.Equal(premier + 5, VarGlobal.nbBouton)
-                Dim outils As XElement() = Construits()
+                Dim outils As XElement() = Construits().Elements().ToArray()
                 Assert.Equal("Bouton" & premier, CStr(outils(0).Attribute("id")))
                 Assert.Equal({"Nouveau", "FileNew", Nothing}, {CStr(outils(0).Attribute("label")), CStr(outils(0).Attribute("imageMso")), CStr(outils(0).Attribute("tag"))})
                 Assert.Equal({"Bouton" & premier + 1, "DateItalien"}, {CStr(outils(1).Attribute("id")), CStr(outils(1).Attribute("tag"))})
@@ -89,7 +86,7 @@ Public Class OutilsTests
                 Dim numeros As Integer() = VarGlobal.tableOutils.Cast(Of classeOutils).Select(Function(o) o.monNumero).ToArray()
                 ChoisirOutils(numeros)
                 Cliquer(fenetre.Fermer)
-                Assert.True(Construits().Length >= numeros.Length)
+                Assert.True(Construits().Elements().Count() >= numeros.Length)
             End Sub)
     End Sub
 End Class
