@@ -21,7 +21,7 @@ Public Class AjouterGroupe
         If nom = "" Then
             nom = "groupe" + nbGroupe.ToString()
         End If
-        AjouterOnglet.texteGroupe.Append("<group id=" & Chr(34) + "Groupe" + CStr(nbGroupe) + Chr(34) & " label=" & Chr(34) + nom + Chr(34) & " > ")
+        AjouterOnglet.texteGroupe.Append("<group id=" & Chr(34) + "Groupe" + CStr(nbGroupe) + Chr(34) & " label=" & Chr(34) + Security.SecurityElement.Escape(nom) + Chr(34) & " > ")
         AjouterOnglet.texteGroupe.Append(groupe)
         AjouterOnglet.texteGroupe.Append("</group>")
         nbGroupe += 1

@@ -9,7 +9,7 @@ Public Class AjouterOnglet
     Private Function Creer_Onglet(ByVal nom As String) As String
         Dim id_onglet As String = "Onglet" + CStr(nbTab)
         Dim id_groupe As String = "Groupe" + CStr(nbGroupe)
-        Dim texte As String = "<tab id=" & Chr(34) + id_onglet + Chr(34) & " label =" & Chr(34) + nom + Chr(34) + " insertBeforeMso=" & Chr(34) + "TabPageLayoutWord" + Chr(34) & ">"
+        Dim texte As String = "<tab id=" & Chr(34) + id_onglet + Chr(34) & " label =" & Chr(34) + Security.SecurityElement.Escape(nom) + Chr(34) + " insertBeforeMso=" & Chr(34) + "TabPageLayoutWord" + Chr(34) & ">"
         texte += "<group id=" & Chr(34) + id_groupe + Chr(34) & " > "
         texte += "<button id=" & Chr(34) + "personnaliser" + CStr(nbTab) + Chr(34) & " label=" & Chr(34) + "Personnaliser" + Chr(34) & " image=" & Chr(34) + "personnaliser" + Chr(34) & " size=" & Chr(34) + "large" + Chr(34) & " onAction=" & Chr(34) + "informations" + Chr(34) & " />"
         ' The tab element stays open here; ButtonFermerOnglet_Click appends the remaining groups

@@ -111,7 +111,7 @@ Public Class AjouterOutils
             texte_Outil = "<gallery id =""Titres" & nbBouton & """ label=""Titres"" imageMso=""CreateMacro"" size=""large""  columns=""1"" getItemCount=""getNBNumTitres"" getItemLabel=""getNumLabelTitres"" onAction=""InsererTitres""/>"
         ElseIf groupe = 6 Then
 
-            texte_Outil = "<menu id = ""MathsBouton0"" itemSize = ""large""  image=""Taddition"" size=""large"" >"
+            texte_Outil = "<menu id = ""MathsBouton0" & nbBouton & """ itemSize = ""large""  image=""Taddition"" size=""large"" >"
             texte_Outil = texte_Outil & "<button id=""TableA1" & nbBouton & """ image=""A1"" onAction=""TableA1""/>"
             texte_Outil = texte_Outil & "<button id=""TableA2" & nbBouton & """ image=""A2"" onAction=""TableA2""/>"
             texte_Outil = texte_Outil & "<button id=""TableA3" & nbBouton & """ image=""A3"" onAction=""TableA3""/>"
@@ -125,7 +125,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "</menu>"
 
         ElseIf groupe = 7 Then
-            texte_Outil = "<menu id = ""MathsBouton1"" itemSize = ""large"" image=""Tmultiplication"" size=""large"" >"
+            texte_Outil = "<menu id = ""MathsBouton1" & nbBouton & """ itemSize = ""large"" image=""Tmultiplication"" size=""large"" >"
             texte_Outil = texte_Outil & "<button id=""Table2" & nbBouton & """ image=""x2"" onAction=""TableM2""/>"
             texte_Outil = texte_Outil & "<button id=""Table3" & nbBouton & """ image=""x3"" onAction=""TableM3""/>"
             texte_Outil = texte_Outil & "<button id=""Table4" & nbBouton & """ image=""x4"" onAction=""TableM4""/>"
@@ -185,21 +185,21 @@ Public Class AjouterOutils
 
         ElseIf groupe = 20 Then
             texte_Outil = "<menu id=""Date" & nbBouton & """ label=""Insérer Date"" imageMso=""ReviewCombineRevisions"" size=""large"" >"
-            texte_Outil = texte_Outil & "<button id=""DateFrancais"" tag=""DateFrancais"" label=""en français"" image=""DrapeauF"" onAction=""InsererDate"" />"
-            texte_Outil = texte_Outil & "<button id=""DateAnglais"" tag =""DateAnglais"" label=""en anglais"" image=""DrapeauAn"" onAction=""InsererDate"" />"
-            texte_Outil = texte_Outil & "<button id=""DateAllemand"" tag=""DateAllemand"" label=""en allemand"" image=""DrapeauAl"" onAction=""InsererDate"" />"
-            texte_Outil = texte_Outil & "<button id=""DateEspagnol"" tag=""DateEspagnol"" label=""en espagnol""  image=""DrapeauE"" onAction=""InsererDate"" />"
-            texte_Outil = texte_Outil & "<button id=""DateItalien"" tag=""DateItalien"" label=""en italien"" image=""DrapeauI"" onAction=""InsererDate"" />"
-            texte_Outil = texte_Outil & "<button id=""DateNeerlandais"" tag=""DateNeerlandais"" label=""en néerlandais"" image=""DrapeauNeerlandais"" onAction=""InsererDate"" />"
+            texte_Outil = texte_Outil & "<button id=""DateFrancais" & nbBouton & """ tag=""DateFrancais"" label=""en français"" image=""DrapeauF"" onAction=""InsererDate"" />"
+            texte_Outil = texte_Outil & "<button id=""DateAnglais" & nbBouton & """ tag =""DateAnglais"" label=""en anglais"" image=""DrapeauAn"" onAction=""InsererDate"" />"
+            texte_Outil = texte_Outil & "<button id=""DateAllemand" & nbBouton & """ tag=""DateAllemand"" label=""en allemand"" image=""DrapeauAl"" onAction=""InsererDate"" />"
+            texte_Outil = texte_Outil & "<button id=""DateEspagnol" & nbBouton & """ tag=""DateEspagnol"" label=""en espagnol""  image=""DrapeauE"" onAction=""InsererDate"" />"
+            texte_Outil = texte_Outil & "<button id=""DateItalien" & nbBouton & """ tag=""DateItalien"" label=""en italien"" image=""DrapeauI"" onAction=""InsererDate"" />"
+            texte_Outil = texte_Outil & "<button id=""DateNeerlandais" & nbBouton & """ tag=""DateNeerlandais"" label=""en néerlandais"" image=""DrapeauNeerlandais"" onAction=""InsererDate"" />"
             texte_Outil = texte_Outil & "</menu>"
 
         ElseIf groupe = 21 Then
             texte_Outil = "<menu id=""EvaluationLangue" & nbBouton & """ label=""Evaluation"" imageMso=""FunctionsTextInsertGallery"" size=""large"">"
-            texte_Outil = texte_Outil & "<button id=""EvaluationFrancais"" tag=""EvaluationFrancais"" label=""en français"" image=""DrapeauF"" onAction=""insererEvaluation"" />"
-            texte_Outil = texte_Outil & "<button id=""EvaluationAnglais"" tag=""EvaluationAnglais"" label=""en anglais""  image=""DrapeauAn"" onAction=""insererEvaluation"" />"
-            texte_Outil = texte_Outil & "<button id=""EvaluationAllemand"" tag=""EvaluationAllemand"" label=""en allemand""  image=""DrapeauAl"" onAction=""insererEvaluation"" />"
-            texte_Outil = texte_Outil & "<button id=""EvaluationEspagnol"" tag=""EvaluationEspagnol"" label=""en espagnol""  image=""DrapeauE"" onAction=""insererEvaluation"" />"
-            texte_Outil = texte_Outil & "<button id=""EvaluationItalien"" tag=""EvaluationItalien"" label=""en italien""  image=""DrapeauI"" onAction=""insererEvaluation"" />"
+            texte_Outil = texte_Outil & "<button id=""EvaluationFrancais" & nbBouton & """ tag=""EvaluationFrancais"" label=""en français"" image=""DrapeauF"" onAction=""insererEvaluation"" />"
+            texte_Outil = texte_Outil & "<button id=""EvaluationAnglais" & nbBouton & """ tag=""EvaluationAnglais"" label=""en anglais""  image=""DrapeauAn"" onAction=""insererEvaluation"" />"
+            texte_Outil = texte_Outil & "<button id=""EvaluationAllemand" & nbBouton & """ tag=""EvaluationAllemand"" label=""en allemand""  image=""DrapeauAl"" onAction=""insererEvaluation"" />"
+            texte_Outil = texte_Outil & "<button id=""EvaluationEspagnol" & nbBouton & """ tag=""EvaluationEspagnol"" label=""en espagnol""  image=""DrapeauE"" onAction=""insererEvaluation"" />"
+            texte_Outil = texte_Outil & "<button id=""EvaluationItalien" & nbBouton & """ tag=""EvaluationItalien"" label=""en italien""  image=""DrapeauI"" onAction=""insererEvaluation"" />"
             texte_Outil = texte_Outil & "</menu>"
 
         ElseIf groupe = 22 Then
@@ -246,7 +246,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurDiv3" & nbBouton & """ title=""Poseur de divisions"" />"
             texte_Outil = texte_Outil & "<button id=""DivisionSV1" & nbBouton & """ label=""Division euclidienne"" onAction=""PoserUneDivisionSV1""/>"
             texte_Outil = texte_Outil & "<button id=""DivisionSVT1" & nbBouton & """ label=""Division euclidienne à trous"" onAction=""aaDivisionTrous""/>"
-            texte_Outil = texte_Outil & "<menuSeparator id =""separateurDivision" & nbBouton & """ />"
+            texte_Outil = texte_Outil & "<menuSeparator id =""separateurDivision1" & nbBouton & """ />"
             texte_Outil = texte_Outil & "<button id=""DivisionD1" & nbBouton & """ label=""Division décimale"" onAction=""PoserUneDivisionV1""/>"
 
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurDiv1" & nbBouton & """ title=""Créateur de gabarits de divisions"" />"
@@ -262,7 +262,7 @@ Public Class AjouterOutils
             ' this call's nbBouton, and every call gets a different one, so they never clash with
             ' a separate kind 22 to 25 tool. For example, kind 22 built at 2 gives menuAddition2
             ' and kind 26 built at 3 gives menuAddition3.
-            texte_Outil = "<menu id = ""menuOperations" & nbBouton & """ itemSize = ""large"" label=""Opérations complet"" image=""menu_op1"" size=""large"" >"
+            texte_Outil = "<menu id = ""menuOperations1" & nbBouton & """ itemSize = ""large"" label=""Opérations complet"" image=""menu_op1"" size=""large"" >"
             texte_Outil = texte_Outil & "<menu id = ""menuAddition" & nbBouton & """ itemSize = ""large"" label=""Additions"" image=""addition""  >"
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurAdd1" & nbBouton & """ title=""Poseur d'additions"" />"
             texte_Outil = texte_Outil & "<button id = ""AdditionP1" & nbBouton & """ label=""Poser une addition "" onAction=""PoserUneAdditionV1""/>"
@@ -303,7 +303,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurDiv3" & nbBouton & """  title=""Poseur de divisions"" />"
             texte_Outil = texte_Outil & "<button id=""DivisionSV1" & nbBouton & """ label=""Division euclidienne"" onAction=""PoserUneDivisionSV1""/>"
             texte_Outil = texte_Outil & "<button id=""DivisionSVT1" & nbBouton & """ label=""Division euclidienne à trous"" onAction=""aaDivisionTrous""/>"
-            texte_Outil = texte_Outil & "<menuSeparator id =""separateurDivision" & nbBouton & """ />"
+            texte_Outil = texte_Outil & "<menuSeparator id =""separateurDivision1" & nbBouton & """ />"
             texte_Outil = texte_Outil & "<button id=""DivisionD1" & nbBouton & """ label=""Division décimale"" onAction=""PoserUneDivisionV1""/>"
 
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurDiv1" & nbBouton & """ title=""Créateur de gabarits de divisions"" />"
@@ -351,7 +351,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<menu id = ""menuDivision" & nbBouton & """  itemSize = ""large"" label = ""Divisions"" image=""division""  >"
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurDiv3" & nbBouton & """  title=""Poseur de divisions"" />"
             texte_Outil = texte_Outil & "<button id=""DivisionSV1" & nbBouton & """ label=""Division euclidienne"" onAction=""PoserUneDivisionSV1""/>"
-            texte_Outil = texte_Outil & "<menuSeparator id =""separateurDivision" & nbBouton & """ />"
+            texte_Outil = texte_Outil & "<menuSeparator id =""separateurDivision1" & nbBouton & """ />"
             texte_Outil = texte_Outil & "<button id=""DivisionD1" & nbBouton & """ label=""Division décimale"" onAction=""PoserUneDivisionV1""/>"
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurDiv1" & nbBouton & """ title=""Créateur de gabarits de divisions"" />"
             texte_Outil = texte_Outil & "<button id=""DivisionSVG1" & nbBouton & """ label=""Gabarit de division euclidienne"" onAction=""PoserUneDivisionSVG1""/>"
@@ -406,13 +406,13 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "</box> "
 
         ElseIf groupe = 31 Then
-            texte_Outil = "<box id=""boxCorrecteur"">"
-            texte_Outil = texte_Outil & "<button id=""CorrecteurOn"" label=""Correcteur ON"" image=""CorrecteurOn"" size=""large"" onAction=""CorrecteurOn""/>"
+            texte_Outil = "<box id=""boxCorrecteur" & nbBouton & """>"
+            texte_Outil = texte_Outil & "<button id=""CorrecteurOn" & nbBouton & """ label=""Correcteur ON"" image=""CorrecteurOn"" size=""large"" onAction=""CorrecteurOn""/>"
             ' getVisible lets the ribbon ask fncGetVisibleON whether to show this marker, so its
             ' visibility is decided at run time, not here.
-            texte_Outil = texte_Outil & "<button id=""on"" imageMso=""TagMarkComplete"" getVisible=""fncGetVisibleON""/>"
-            texte_Outil = texte_Outil & "<button id=""CorrecteurOff"" label=""Correcteur OFF"" image=""CorrecteurOff"" size=""large"" onAction=""CorrecteurOff""/>"
-            texte_Outil = texte_Outil & "<button id=""off"" imageMso=""TagMarkComplete"" getVisible=""fncGetVisibleOFF""/>"
+            texte_Outil = texte_Outil & "<button id=""on" & nbBouton & """ imageMso=""TagMarkComplete"" getVisible=""fncGetVisibleON""/>"
+            texte_Outil = texte_Outil & "<button id=""CorrecteurOff" & nbBouton & """ label=""Correcteur OFF"" image=""CorrecteurOff"" size=""large"" onAction=""CorrecteurOff""/>"
+            texte_Outil = texte_Outil & "<button id=""off" & nbBouton & """ imageMso=""TagMarkComplete"" getVisible=""fncGetVisibleOFF""/>"
             texte_Outil = texte_Outil & "</box>"
         End If
         ' nbBouton advances only after the markup is built. Every id from one call shares one
