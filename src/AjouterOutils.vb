@@ -25,11 +25,11 @@ Public Class AjouterOutils
         Dim str As String = "num = " & id.ToString
         Dim select_Creation() As DataRow = table.Select(str)
 
-        Dim groupe = select_Creation(0)(1)
+        Dim typeId = select_Creation(0)(1)
         ' Kinds 0, 1 and 11 to 15 take their text from the row. Every other kind emits fixed
         ' markup and uses the row only to choose it. A kind with no branch, such as 17 to 19,
         ' yields an empty string.
-        If groupe = 0 Then
+        If typeId = 0 Then
 
                 ' When column 7 holds extra attributes, column 2 becomes the control id itself, so
                 ' it must be unique in the ribbon. Otherwise the id is generated from nbBouton,
@@ -56,14 +56,14 @@ Public Class AjouterOutils
                 End If
                 texte_Outil = texte_Outil & " />"
 
-        ElseIf groupe = 1 Then
+        ElseIf typeId = 1 Then
             ' Kinds 1 and 11 to 15 point at a built-in Office control through idMso. No nbBouton
             ' suffix is added, and column 2 must name a built-in control. The six kinds differ
             ' only by element type and large size.
             texte_Outil = "<button idMso=""" & select_Creation(0)(2) & """ label =""" & select_Creation(0)(3) & """/> "
 
 
-        ElseIf groupe = 2 Then
+        ElseIf typeId = 2 Then
             ' Every generated id in the fixed blocks ends with nbBouton. The same block can then
             ' appear several times in one ribbon without two controls sharing an id.
             texte_Outil = "<menu id=""saut" & nbBouton & """ imageMso=""PageBreakInsertOrRemove"" size=""large"" label=""saut"">"
@@ -72,7 +72,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""sautSection" & nbBouton & """ label=""Page suivante"" image=""SautSectionPage"" onAction=""SectionSautPage""/> "
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 3 Then
+        ElseIf typeId = 3 Then
             ' All colour buttons in the three boxes call the same crayon callback. Only their id
             ' and tag set them apart.
             texte_Outil = "<box id = ""boxCrayon1" & nbBouton & """ > <gallery idMso=""TextHighlightColorPicker"" showLabel=""false""/>"
@@ -103,13 +103,13 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<toggleButton idMso = ""Italic"" label=""Italique"" />"
             texte_Outil = texte_Outil & "</box>"
 
-        ElseIf groupe = 4 Then
+        ElseIf typeId = 4 Then
             ' getItemCount and getItemLabel name callbacks that fill the gallery at run time, so
             ' its items are not part of this markup.
             texte_Outil = "<gallery id =""TitresH" & nbBouton & """ label=""En Tête prédéfini"" imageMso=""GoToHeader"" size=""large""  columns=""1"" getItemCount=""getNBNumTitresH"" getItemLabel=""getNumLabelTitresH"" onAction=""InsererTitresH""/>"
-        ElseIf groupe = 5 Then
+        ElseIf typeId = 5 Then
             texte_Outil = "<gallery id =""Titres" & nbBouton & """ label=""Titres"" imageMso=""CreateMacro"" size=""large""  columns=""1"" getItemCount=""getNBNumTitres"" getItemLabel=""getNumLabelTitres"" onAction=""InsererTitres""/>"
-        ElseIf groupe = 6 Then
+        ElseIf typeId = 6 Then
 
             texte_Outil = "<menu id = ""MathsBouton0" & nbBouton & """ itemSize = ""large""  image=""Taddition"" size=""large"" >"
             texte_Outil = texte_Outil & "<button id=""TableA1" & nbBouton & """ image=""A1"" onAction=""TableA1""/>"
@@ -124,7 +124,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""TableA10" & nbBouton & """ image=""A10"" onAction=""TableA10""/>"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 7 Then
+        ElseIf typeId = 7 Then
             texte_Outil = "<menu id = ""MathsBouton1" & nbBouton & """ itemSize = ""large"" image=""Tmultiplication"" size=""large"" >"
             texte_Outil = texte_Outil & "<button id=""Table2" & nbBouton & """ image=""x2"" onAction=""TableM2""/>"
             texte_Outil = texte_Outil & "<button id=""Table3" & nbBouton & """ image=""x3"" onAction=""TableM3""/>"
@@ -136,10 +136,10 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""Table9" & nbBouton & """ image=""x9"" onAction=""TableM9""/>"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 8 Then
+        ElseIf typeId = 8 Then
             texte_Outil = "<gallery idMso=""TableInsertGallery"" size=""large""  />"
 
-        ElseIf groupe = 9 Then
+        ElseIf typeId = 9 Then
             ' No enclosing menu or box: kind 9 places eight separate large buttons straight into
             ' the group being built, and kind 10 does the same with six.
             texte_Outil = "<button id=""Fraction1" & nbBouton & """ label=""Une unité"" image=""Fraction1"" size=""large"" onAction=""Fraction1"" />"
@@ -151,7 +151,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id = ""Fraction8" & nbBouton & """ label=""1/8 unité"" image=""Fraction8"" size=""large"" onAction=""Fraction8"" />"
             texte_Outil = texte_Outil & "<button id = ""Fraction9" & nbBouton & """ label=""1/9 unité"" image=""Fraction9"" size=""large"" onAction=""Fraction9"" />"
 
-        ElseIf groupe = 10 Then
+        ElseIf typeId = 10 Then
             texte_Outil = "<button id=""PeriodeBleue" & nbBouton & """ tag=""PeriodeBleue"" label=""Période bleue"" image=""FrisePB"" size=""large"" onAction=""afficherPeriode"" />"
             texte_Outil = texte_Outil & "<button id=""PeriodeVerte" & nbBouton & """ tag=""PeriodeVerte"" label=""Période verte"" image=""FrisePV"" size=""large"" onAction=""afficherPeriode"" />"
             texte_Outil = texte_Outil & "<button id=""PeriodeMarron" & nbBouton & """ tag=""PeriodeMarron"" label=""Période marron"" image=""FrisePM"" size=""large"" onAction=""afficherPeriode"" />"
@@ -159,23 +159,23 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""PeriodeOrange" & nbBouton & """ tag=""PeriodeOrange"" label=""Période orange"" image=""FrisePO"" size=""large"" onAction=""afficherPeriode"" />"
             texte_Outil = texte_Outil & "<button id=""PeriodeJaune" & nbBouton & """ tag=""PeriodeJaune"" label=""Période jaune"" image=""FrisePJ"" size=""large"" onAction=""afficherPeriode"" />"
 
-        ElseIf groupe = 11 Then
+        ElseIf typeId = 11 Then
             texte_Outil = "<gallery idMso=""" & select_Creation(0)(2) & """ label =""" & select_Creation(0)(3) & """/> "
 
-        ElseIf groupe = 12 Then
+        ElseIf typeId = 12 Then
             texte_Outil = "<gallery idMso=""" & select_Creation(0)(2) & """ size=""large"" label =""" & select_Creation(0)(3) & """/> "
 
 
-        ElseIf groupe = 13 Then
+        ElseIf typeId = 13 Then
             texte_Outil = "<button idMso=""" & select_Creation(0)(2) & """ size=""large"" label =""" & select_Creation(0)(3) & """/> "
 
-        ElseIf groupe = 14 Then
+        ElseIf typeId = 14 Then
             texte_Outil = "<toggleButton idMso=""" & select_Creation(0)(2) & """ size=""large"" label =""" & select_Creation(0)(3) & """/> "
 
-        ElseIf groupe = 15 Then
+        ElseIf typeId = 15 Then
             texte_Outil = "<toggleButton idMso=""" & select_Creation(0)(2) & """ label =""" & select_Creation(0)(3) & """/> "
 
-        ElseIf groupe = 16 Then
+        ElseIf typeId = 16 Then
             texte_Outil = "<menu id=""menu" & nbBouton & """ label=""Alignement"" imageMso =""ViewDraftView"" size =""large"">"
             texte_Outil = texte_Outil & "<toggleButton idMso=""AlignLeft"" label=""Gauche"" />"
             texte_Outil = texte_Outil & "<toggleButton idMso=""AlignCenter"" label=""Centrer"" />"
@@ -183,7 +183,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<toggleButton idMso=""AlignJustify"" label=""Justifier"" />"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 20 Then
+        ElseIf typeId = 20 Then
             texte_Outil = "<menu id=""Date" & nbBouton & """ label=""Insérer Date"" imageMso=""ReviewCombineRevisions"" size=""large"" >"
             texte_Outil = texte_Outil & "<button id=""DateFrancais" & nbBouton & """ tag=""DateFrancais"" label=""en français"" image=""DrapeauF"" onAction=""InsererDate"" />"
             texte_Outil = texte_Outil & "<button id=""DateAnglais" & nbBouton & """ tag =""DateAnglais"" label=""en anglais"" image=""DrapeauAn"" onAction=""InsererDate"" />"
@@ -193,7 +193,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""DateNeerlandais" & nbBouton & """ tag=""DateNeerlandais"" label=""en néerlandais"" image=""DrapeauNeerlandais"" onAction=""InsererDate"" />"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 21 Then
+        ElseIf typeId = 21 Then
             texte_Outil = "<menu id=""EvaluationLangue" & nbBouton & """ label=""Evaluation"" imageMso=""FunctionsTextInsertGallery"" size=""large"">"
             texte_Outil = texte_Outil & "<button id=""EvaluationFrancais" & nbBouton & """ tag=""EvaluationFrancais"" label=""en français"" image=""DrapeauF"" onAction=""insererEvaluation"" />"
             texte_Outil = texte_Outil & "<button id=""EvaluationAnglais" & nbBouton & """ tag=""EvaluationAnglais"" label=""en anglais""  image=""DrapeauAn"" onAction=""insererEvaluation"" />"
@@ -202,7 +202,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""EvaluationItalien" & nbBouton & """ tag=""EvaluationItalien"" label=""en italien""  image=""DrapeauI"" onAction=""insererEvaluation"" />"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 22 Then
+        ElseIf typeId = 22 Then
             texte_Outil = "<menu id = ""menuAddition" & nbBouton & """ label=""Additions"" image=""addition"" size=""large"" >"
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurAdd1" & nbBouton & """ title=""Poseur d'additions"" />"
             texte_Outil = texte_Outil & "<button id = ""AdditionP1" & nbBouton & """ label=""Poser une addition "" onAction=""PoserUneAdditionV1""/>"
@@ -216,7 +216,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id = ""AdditionD" & nbBouton & """ label=""Addition""  image=""dureePlus"" onAction=""afficheAdditionDuree""/>"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 23 Then
+        ElseIf typeId = 23 Then
             texte_Outil = "<menu id = ""menuSoustractionT" & nbBouton & """ label=""Soustractions"" image=""soustraction"" size=""large"" >"
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurSous1" & nbBouton & """ title=""Poseur de soustractions"" />"
             texte_Outil = texte_Outil & "<button id=""SoustractionP1" & nbBouton & """ label=""Poser une soustraction"" onAction=""PoserUneSoustractionV1""/>"
@@ -229,7 +229,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""SoustractionD" & nbBouton & """ label=""Soustraction""  image=""dureeMoins"" onAction=""afficheSoustractionDuree""/>"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 24 Then
+        ElseIf typeId = 24 Then
             texte_Outil = "<menu id = ""menuMultiplication" & nbBouton & """ label=""Multiplications"" image=""multiplication"" size =""large"" >"
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurMult3" & nbBouton & """ title=""Poseur de multiplications"" />"
             texte_Outil = texte_Outil & "<button id=""MultiplicationP1" & nbBouton & """ label=""Poser une multiplication "" onAction=""PoserUneMultiplicationV1""/>"
@@ -241,7 +241,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""MultiplicationL" & nbBouton & """ tag=""MultiplicationL"" label=""2 nombres""  onAction=""insererGabarit""/>"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 25 Then
+        ElseIf typeId = 25 Then
             texte_Outil = "<menu id = ""menuDivision" & nbBouton & """  label = ""Divisions"" image=""division"" size =""large"" >"
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurDiv3" & nbBouton & """ title=""Poseur de divisions"" />"
             texte_Outil = texte_Outil & "<button id=""DivisionSV1" & nbBouton & """ label=""Division euclidienne"" onAction=""PoserUneDivisionSV1""/>"
@@ -257,7 +257,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""DivisionL" & nbBouton & """ tag=""DivisionL"" label=""2 nombres""  onAction=""insererGabarit""/>"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 26 Then
+        ElseIf typeId = 26 Then
             ' Kind 26 nests the menus of kinds 22 to 25 inside one outer menu. Inner ids share
             ' this call's nbBouton, and every call gets a different one, so they never clash with
             ' a separate kind 22 to 25 tool. For example, kind 22 built at 2 gives menuAddition2
@@ -317,7 +317,7 @@ Public Class AjouterOutils
             ' opened at the start of this branch.
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 27 Then
+        ElseIf typeId = 27 Then
             ' Same layout as kind 26 without the "à trous" buttons and without the duration
             ' entries.
             texte_Outil = "<menu id = ""menuOperations2" & nbBouton & """ itemSize = ""large"" label=""Opérations simplifié"" image=""menu_op2"" size=""large"" >"
@@ -362,13 +362,13 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "</menu>"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 28 Then
+        ElseIf typeId = 28 Then
             texte_Outil = "<menu id = ""menuOperationsDuree" & nbBouton & """ itemSize = ""large"" label=""Opérations de durée"" image=""dureePlus"" size=""large"" >"
             texte_Outil = texte_Outil & "<button id = ""AdditionD" & nbBouton & """ label=""Addition""  image=""dureePlus"" onAction=""afficheAdditionDuree""/>"
             texte_Outil = texte_Outil & "<button id=""SoustractionD" & nbBouton & """ label=""Soustraction""  image=""dureeMoins"" onAction=""afficheSoustractionDuree""/>"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 29 Then
+        ElseIf typeId = 29 Then
             texte_Outil = "<menu id = ""menuConversion" & nbBouton & """ itemSize = ""large"" label=""Tableaux de conversion"" image=""conversion"" size=""large"">"
             texte_Outil = texte_Outil & "<menuSeparator id =""separateurConversion1" & nbBouton & """ title=""Tableaux de conversion à insérer"" />"
             texte_Outil = texte_Outil & "<button id=""ConversionLongueur" & nbBouton & """ tag=""ConversionLongueur"" label=""Longueur"" image=""metreRuban"" onAction=""creerTableauConversion"" />"
@@ -382,7 +382,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<button id=""NombresDecimaux" & nbBouton & """ tag=""NombresDecimaux"" label=""Nombres décimaux"" image=""GrandsNombres"" onAction=""creerTableauConversion"" />"
             texte_Outil = texte_Outil & "</menu>"
 
-        ElseIf groupe = 30 Then
+        ElseIf typeId = 30 Then
             texte_Outil = "<box id=""boxWord1" & nbBouton & """>"
             texte_Outil = texte_Outil & "<splitButton id=""splitButton" & nbBouton & """ showLabel=""false""> "
             texte_Outil = texte_Outil & "<menu id=""menu" & nbBouton & """ >"
@@ -405,7 +405,7 @@ Public Class AjouterOutils
             texte_Outil = texte_Outil & "<toggleButton idMso=""Strikethrough"" label=""Barré"" /> "
             texte_Outil = texte_Outil & "</box> "
 
-        ElseIf groupe = 31 Then
+        ElseIf typeId = 31 Then
             texte_Outil = "<box id=""boxCorrecteur" & nbBouton & """>"
             texte_Outil = texte_Outil & "<button id=""CorrecteurOn" & nbBouton & """ label=""Correcteur ON"" image=""CorrecteurOn"" size=""large"" onAction=""CorrecteurOn""/>"
             ' getVisible lets the ribbon ask fncGetVisibleON whether to show this marker, so its
