@@ -25,7 +25,7 @@ Public Class AjouterOnglet
             ' Clear first so that leaving the box again replaces the markup instead of adding a
             ' second tab.
             texteOnglet.Clear()
-            texteOnglet.Append(Creer_Onglet(CStr(NomOnglet.Text)))
+            texteOnglet.Append(Creer_Onglet(NomOnglet.Text))
         Else
             texteOnglet.Clear()
             texteOnglet.Append(Creer_Onglet("onglet" + nbTab.ToString()))

@@ -433,7 +433,7 @@ Public Class AjouterOutils
             ListBox3.SetSelected(k, True)
             ' The number is read through SelectedItem after selecting the row. It is turned into
             ' an Integer by implicit conversion, so an entry that is not numeric throws here.
-            n = ((ListBox3.SelectedItem).ToString)
+            n = ListBox3.SelectedItem.ToString
             outil.Append(Creer_Outil(n))
             ListBox3.SetSelected(k, False)
 

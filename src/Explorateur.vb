@@ -48,9 +48,7 @@ Public Class Explorateur
     Private Sub MytrView1_AfterSelect(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.TreeViewEventArgs) _
     Handles MytrView1.AfterSelect
-        Dim nodSelected As System.Windows.Forms.TreeNode
-        nodSelected = e.Node
-        MyPathLabel.Text = nodSelected.FullPath.Replace("/\", "/")
+        MyPathLabel.Text = e.Node.FullPath.Replace("/\", "/")
     End Sub
 
     Private Sub Explorateur_Load(sender As Object, e As EventArgs) Handles MyBase.Load

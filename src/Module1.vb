@@ -71,8 +71,7 @@ Module Module1
     End Sub
 
     Private Function Changer_Extension(filename As String, extension As String) As String
-        Dim result As String = System.IO.Path.ChangeExtension(filename, extension)
-        Return result
+        Return System.IO.Path.ChangeExtension(filename, extension)
     End Function
 
 
